@@ -15,6 +15,7 @@ Namespace ASP
     <CompilerGlobalScope()>
     Public Class admin_addomains_edit_aspx
         Inherits Global.admin_addomains_edit
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __fileDependencies As Object
