@@ -81,16 +81,13 @@ Public Class EditPageTests
     End Sub
 
     <Fact>
-    Public Sub AnAccountWithoutTheRoleIsSentAway()
+    Public Sub AnAccountWithoutTheRoleOrAnIDWithNoRecordIsSentToItsErrorPage()
         Dim page As New Browser("user")
         page.Open("1")
         Assert.Equal(302, page.Status)
         Assert.Equal("/error/nonsecurityadmin.aspx", page.Location)
-    End Sub
 
-    <Fact>
-    Public Sub AnIDWithNoRecordIsSentToRecordNotFound()
-        Dim page As New Browser("admin")
+        page = New Browser("admin")
         page.Open("99")
         Assert.Equal(302, page.Status)
         Assert.Equal("/error/recordnotfound.aspx", page.Location)
