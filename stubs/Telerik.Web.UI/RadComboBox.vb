@@ -10,13 +10,11 @@ Namespace Telerik.Web.UI
     Public Enum RadComboBoxSort
         None
         Ascending
-        Descending
     End Enum
 
     Public Enum RadComboBoxFilter
         None
         Contains
-        StartsWith
     End Enum
 
     Public Class RadComboBoxItem
@@ -61,7 +59,6 @@ Namespace Telerik.Web.UI
         Public Sub SortItems()
             If Sort = RadComboBoxSort.None Then Return
             Dim sorted As List(Of RadComboBoxItem) = Items.OrderBy(Function(i) i.Text, StringComparer.CurrentCultureIgnoreCase).ToList()
-            If Sort = RadComboBoxSort.Descending Then sorted.Reverse()
             Items.Clear()
             Items.AddRange(sorted)
         End Sub
