@@ -80,13 +80,10 @@ Public Class admin_addomains_edit
 
     Sub PopulateFields()
 
-        Dim sResult As String = ""
-
-        Dim dt As New DataTable
-        dt = ActiveDirectory.QueryADDomains(LCase(Request.QueryString("ADDomainID")), "", "")
+        Dim dt As DataTable = ActiveDirectory.QueryADDomains(LCase(Request.QueryString("ADDomainID")), "", "")
 
         If dt.Rows.Count = 0 Then
-            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name.ToString
+            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Passing False does not end the response, so the rest of Page_Load still runs before
             ' the redirect is sent. FunctionCall is stored first for the error page.
             Response.Redirect("/error/recordnotfound.aspx", False)
