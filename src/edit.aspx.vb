@@ -58,9 +58,9 @@ Public Class admin_addomains_edit
             ADDomainNetBIOS.Focus()
 
             ' This runs after PopulateFields, so it overrides the stored value with the second
-            ' item (LDAP) and locks the choice.
+            ' item (No) and locks the choice.
             If System.Web.HttpContext.Current.Session("FormsBasedAuthentication") = True Then
-                UsedForAuthentication.Items(1).Selected = True ' LDAP Authentication
+                UsedForAuthentication.Items(1).Selected = True
                 UsedForAuthentication.Enabled = False
                 UsedForAuthentication.ToolTip = "Domain authentication is not possible when you have installed the Forms Based Authentication version of Passwordstate."
             End If
